@@ -92,7 +92,7 @@ Public Class MainForm
 
         OpenFileDialog1.AddExtension = True
         OpenFileDialog1.Multiselect = False
-        OpenFileDialog1.Filter = "CSV (Comma delimited) (*.csv)|*.csv"
+        OpenFileDialog1.Filter = "CSV (Comma delimited) (*.csv)|*.csv|GPX (*.gpx)|*.gpx"
 
         Button = OpenFileDialog1.ShowDialog()
         MySourceFile = 1
@@ -101,9 +101,9 @@ Public Class MainForm
             ' The "Cancel" button does NOT trigger the affectation
             MySourceFile = OpenFileDialog1.FileName
             TxtBox_SourceFolder.Text = MySourceFile.ToString                        ' Put the source file name in the control
-            ' Defaults the destination to the source file's folder, keeping the trailing "\" that
-            ' the generated folder path needs.
-            TxtBox_DestFolder.Text = MySourceFile.Substring(0, MySourceFile.LastIndexOf("\") + 1)
+            ' Defaults the destination to the source file's folder, keeping the trailing separator
+            ' ("\" on Windows) that the generated folder path needs.
+            TxtBox_DestFolder.Text = MySourceFile.Substring(0, MySourceFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)
 
             Btn_SourceFolder.Enabled = False
             Btn_DestFolder.Enabled = True
@@ -143,7 +143,12 @@ Public Class MainForm
 
     Private Sub Button_Load_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Load.Click
 
-        Call Load_CSV_File()       ' We load the file content in the datagridview
+        ' We load the file content in the datagridview
+        If Path.GetExtension(MySourceFile).ToLower = ".gpx" Then
+            Call Load_GPX_File()
+        Else
+            Call Load_CSV_File()
+        End If
 
         CheckBox_Titles.Enabled = True
 
@@ -255,10 +260,10 @@ Public Class MainForm
         ' We prepare the destination folder name
         '-------------------------------------------
         myheader = Date.Now.ToString("yyyyMMddHHmmss")
-        mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf("\") + 1)
+        mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf(Path.DirectorySeparatorChar) + 1)
         ' The output folder is the chosen folder plus the yyyyMMddHHmmss timestamp, "_", and the
         ' source name minus its last 4 characters. This relies on TxtBox_DestFolder ending with
-        ' "\".
+        ' a separator.
         DestFolder = TxtBox_DestFolder.Text & myheader & "_" & mysourcefilename.Substring(0, mysourcefilename.Length - 4)
 
         If Directory.Exists(DestFolder) = False Then
@@ -271,6 +276,8 @@ Public Class MainForm
         If CheckBox_Titles.Checked = True Then
             ' The title row is removed before sorting so it is not mixed into the data. The
             ' progress maximum drops by one so Value never exceeds Maximum, which would throw.
+            ' Mono's grid moves its current cell past the rows while removing one, so it is cleared first.
+            DataGridView1.CurrentCell = Nothing
             DataGridView1.Rows.RemoveAt(0)
             ProgressBar1.Maximum -= 1
         End If
@@ -453,7 +460,7 @@ Public Class MainForm
         '--------------------------
         MyReader = New StreamReader(MySourceFile)
         countofrows = 0
-        mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf("\") + 1)
+        mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf(Path.DirectorySeparatorChar) + 1)
         ' With counter0 = 100, rows load while countofrows is 0 to 100, so up to 101 lines
         ' including any title line. In the Pro version counter0 is ignored.
         While (MyReader.Peek <> -1 And (counter0 >= countofrows Or Pro_version = True))    ' Limitation of rows due to Free version
@@ -495,7 +502,7 @@ Public Class MainForm
         countofrows = 0
 
         mysourcefilename = ""
-        mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf("\") + 1)
+        mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf(Path.DirectorySeparatorChar) + 1)
         mysourcefilename = mysourcefilename.Substring(0, mysourcefilename.Length - 4)            ' We remove the file extension
         switchvar = ""
         ' countofrows only counts waypoint lines, so the free limit applies to waypoints, not raw
