@@ -36,21 +36,15 @@ Public Class LicenceFormTests
     End Sub
 
     <Fact>
-    Public Sub MadeUpKeyIsStoredAndRefused()
+    Public Sub MadeUpAndEmptyKeysAreStoredAndRefusedAndEditingTheKeyClearsTheAnswer()
         Dim form = OpenLicenceForm()
-        form.Txt_Licence_key.Text = "1234567890"
-        form.Btn_Activate_Licence.PerformClick()
+        For Each key As String In {"1234567890", ""}
+            form.Txt_Licence_key.Text = key
+            form.Btn_Activate_Licence.PerformClick()
 
-        Assert.Equal("Licence is not valid.", form.Label6.Text)
-        Assert.Equal("1234567890", Registry.CurrentUser.OpenSubKey("SOFTWARE\lorrirex.com\KMLGenerator1.0").GetValue("Licence"))
-    End Sub
-
-    <Fact>
-    Public Sub EmptyKeyIsRefusedAndEditingTheKeyClearsTheAnswer()
-        Dim form = OpenLicenceForm()
-        form.Txt_Licence_key.Text = ""
-        form.Btn_Activate_Licence.PerformClick()
-        Assert.Equal("Licence is not valid.", form.Label6.Text)
+            Assert.Equal("Licence is not valid.", form.Label6.Text)
+            Assert.Equal(key, Registry.CurrentUser.OpenSubKey("SOFTWARE\lorrirex.com\KMLGenerator1.0").GetValue("Licence"))
+        Next
 
         form.Txt_Licence_key.Text = "1"
         Assert.Equal("", form.Label6.Text)
