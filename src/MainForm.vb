@@ -4,7 +4,7 @@ Imports Microsoft.Win32.Registry
 Public Class MainForm
 
     Private IconList() As String = {"ylw-pushpin.png", "blue-pushpin.png", "grn-pushpin.png", _
-                                    "pink-pushpin.png", "purple-pushpin.png", "red-pushpin.png ", "wht-pushpin.png"}
+                                    "pink-pushpin.png", "purple-pushpin.png", "red-pushpin.png", "wht-pushpin.png"}
 
     Private myFirstLineisTitles As Boolean
     Private MySourceFile As String
@@ -236,6 +236,8 @@ Public Class MainForm
         Dim mytheme As String = ""
         Dim myheader As String
         Dim mysourcefilename As String
+        Dim mykmlfile As String
+        Dim myfileindex As Integer
 
         ' We Update the controls status
         Btn_SourceFolder.Enabled = False
@@ -310,8 +312,15 @@ Public Class MainForm
 
                 ' We remember the current theme
                 mytheme = DataGridView1(ComboBox_Them_Maps.SelectedIndex, counter1).Value
-                ' We create a streamwriter to create a KML file with the theme name
-                StreamWRT = New StreamWriter(DestFolder & "\" & ThemeFileName(mytheme) & ".kml")
+                ' We create a streamwriter to create a KML file with the theme name. A theme whose file
+                ' name is taken (same name but for case or replaced characters) gets a numbered one.
+                mykmlfile = DestFolder & "\" & ThemeFileName(mytheme)
+                myfileindex = 1
+                While File.Exists(mykmlfile & ".kml")
+                    myfileindex += 1
+                    mykmlfile = DestFolder & "\" & ThemeFileName(mytheme) & "_" & myfileindex.ToString
+                End While
+                StreamWRT = New StreamWriter(mykmlfile & ".kml")
                 ' We write the header
                 StreamWRT.Write(kmlstrHeader & ControlChars.NewLine)
                 ' We put the balloon style
@@ -411,7 +420,7 @@ Public Class MainForm
                    "<Snippet maxLines=""4"" align=""Center"">" + mytable + "</Snippet>" + _
                    "<description>" + mytable + "</description>" + ControlChars.NewLine + _
                    "<styleUrl>#myBalloonStyle</styleUrl>" + ControlChars.NewLine + _
-                   "<name>" & argKMLFilename & "</name>" & ControlChars.NewLine & _
+                   "<name>" & System.Security.SecurityElement.Escape(argKMLFilename) & "</name>" & ControlChars.NewLine & _
                     "<Style><LabelStyle><scale>0</scale></LabelStyle>" & ControlChars.NewLine & _
                          "<IconStyle> <scale>0.5</scale>" & ControlChars.NewLine & _
                             "<Icon>" & _
@@ -443,7 +452,7 @@ Public Class MainForm
         MyReader = New StreamReader(MySourceFile)
 
         ' We define the datagridview column count()
-        myreadline = MyReader.ReadLine()
+        myreadline = MyReader.ReadLine() & ""                      ' An empty file reads as one empty line
         myarr1 = myreadline.Split(",")                             ' To count columns
         ' One column more than the first line's field count, to hold the file-name column added to
         ' every row.
@@ -453,11 +462,13 @@ Public Class MainForm
         If DataGridView1.ColumnCount <= 2 Then
             Label_Info.Text = "The source file should contain at least 2 columns separated by a comma (,)." & ControlChars.NewLine & _
                               "Please press on the ""Reset"" button to restart."
+            MyReader.Close()
             Exit Sub
         End If
 
         ' We load the datagridview
         '--------------------------
+        MyReader.Close()
         MyReader = New StreamReader(MySourceFile)
         countofrows = 0
         mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf(Path.DirectorySeparatorChar) + 1)
@@ -474,6 +485,7 @@ Public Class MainForm
             DataGridView1.Rows.Add(myarr1)
             countofrows += 1
         End While
+        MyReader.Close()
 
 
     End Sub
@@ -531,6 +543,7 @@ Public Class MainForm
                 countofrows += 1
             End If
         End While
+        MyReader.Close()
 
     End Sub
     ''' <summary>

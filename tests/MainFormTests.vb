@@ -34,6 +34,8 @@ Public Class MainFormTests
 
         form.CheckBox_Titles.Checked = True
         Assert.Equal(New Object() {"Not_Thematic", "name", "lat", "lon"}, form.ComboBox_Them_Maps.Items.Cast(Of Object)().ToArray())
+        ' The loader has let go of the file.
+        File.Open(Path.Combine(Folder, "sites.csv"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
     End Sub
 
     <Fact>
@@ -61,6 +63,20 @@ Public Class MainFormTests
     End Sub
 
     <Fact>
+    Public Sub GenerateKeepsEachThemeInItsOwnWellFormedFile()
+        Dim form = PickSource("sites.csv", "48.8606,2.3376,Bar/Pub", "48.86,2.3266,Bar_Pub", "48.853,2.3499,Fish & Chips")
+        form.Button_Load.PerformClick()
+        form.ComboBox_Latitude.SelectedIndex = 1
+        form.ComboBox_Longitude.SelectedIndex = 2
+        form.ComboBox_Them_Maps.SelectedIndex = 3
+        form.Button_KML_Gen.PerformClick()
+
+        Dim names = Directory.GetFiles(form.TxtBox_DestFolder.Text).Select(
+            Function(f) Xml.Linq.XDocument.Load(f).Descendants("{http://earth.google.com/kml/2.0}name").Single().Value)
+        Assert.Equal(New String() {"Bar/Pub.kml", "Bar_Pub.kml", "Fish & Chips.kml"}, names.OrderBy(Function(n) n, StringComparer.Ordinal).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub GpxLoadReadsLatitudeAndLongitudeInEitherOrder()
         Dim form = PickSource("walk.gpx", "<gpx>", "<wpt lat=""48.8606"" lon=""2.3376""></wpt>", "<wpt lon=""2.2945"" lat=""48.8584""></wpt>", "</gpx>")
         form.Button_Load.PerformClick()
@@ -70,6 +86,7 @@ Public Class MainFormTests
         Assert.Equal("2.3376", form.DataGridView1(2, 1).Value)
         Assert.Equal("48.8584", form.DataGridView1(1, 2).Value)
         Assert.Equal("2.2945", form.DataGridView1(2, 2).Value)
+        File.Open(Path.Combine(Folder, "walk.gpx"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
     End Sub
 
     <Fact>
@@ -98,6 +115,7 @@ Public Class MainFormTests
         form.Button_Load.PerformClick()
 
         Assert.StartsWith("The source file should contain at least 2 columns", form.Label_Info.Text)
+        File.Open(Path.Combine(Folder, "sites.csv"), FileMode.Open, FileAccess.ReadWrite, FileShare.None).Close()
     End Sub
 
     <Fact>
