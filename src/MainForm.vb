@@ -234,7 +234,6 @@ Public Class MainForm
         Dim myimageurl As String = ""
         Dim myymdhms As String
         Dim mytheme As String = ""
-        Dim myheader As String
         Dim mysourcefilename As String
         Dim mykmlfile As String
         Dim myfileindex As Integer
@@ -261,12 +260,12 @@ Public Class MainForm
 
         ' We prepare the destination folder name
         '-------------------------------------------
-        myheader = Date.Now.ToString("yyyyMMddHHmmss")
+        myymdhms = Date.Now.ToString("yyyyMMddHHmmss")
         mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf(Path.DirectorySeparatorChar) + 1)
         ' The output folder is the chosen folder plus the yyyyMMddHHmmss timestamp, "_", and the
         ' source name minus its last 4 characters. This relies on TxtBox_DestFolder ending with
         ' a separator.
-        DestFolder = TxtBox_DestFolder.Text & myheader & "_" & mysourcefilename.Substring(0, mysourcefilename.Length - 4)
+        DestFolder = TxtBox_DestFolder.Text & myymdhms & "_" & mysourcefilename.Substring(0, mysourcefilename.Length - 4)
 
         If Directory.Exists(DestFolder) = False Then
             Directory.CreateDirectory(DestFolder)
@@ -371,7 +370,7 @@ Public Class MainForm
 
 
     End Sub
-    Private Sub Button_Go_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Results.Click
+    Private Sub Button_Results_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button_Results.Click
 
         System.Diagnostics.Process.Start("explorer.exe", Me.TxtBox_DestFolder.Text)
 
@@ -608,7 +607,7 @@ Public Class MainForm
         Call Call_Web_Browser("http://www.lorrirex.com")
 
     End Sub
-    Private Sub Btn_Activate_Licence_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Upgrade_To_Pro.Click
+    Private Sub Btn_Upgrade_To_Pro_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Upgrade_To_Pro.Click
 
         ' The form is shown modelessly. Pro_version is only re-read in Initialisation, at start-up
         ' or on Reset.
