@@ -100,7 +100,7 @@ Public Class MainForm
         If Button = DialogResult.OK Then
             ' The "Cancel" button does NOT trigger the affectation
             MySourceFile = OpenFileDialog1.FileName
-            TxtBox_SourceFolder.Text = MySourceFile.ToString                        ' Put the source file name in the control
+            TxtBox_SourceFolder.Text = MySourceFile                                 ' Put the source file name in the control
             ' Defaults the destination to the source file's folder, keeping the trailing separator
             ' ("\" on Windows) that the generated folder path needs.
             TxtBox_DestFolder.Text = MySourceFile.Substring(0, MySourceFile.LastIndexOf(Path.DirectorySeparatorChar) + 1)
@@ -398,7 +398,6 @@ Public Class MainForm
 
         Dim mystring, mytable As String
         Dim i As Integer = 1
-        Dim mytabletitles As String = htmlTableTitles
         Dim mytablecore As String
 
         mytablecore = ""
@@ -409,7 +408,7 @@ Public Class MainForm
         Loop Until i = DataGridView1.Columns.Count
         ' The HTML table sits in CDATA so its tags are not read as KML elements.
         mytable = "<![CDATA[<table border=""1"" cellspacing=""0"" cellpadding=""3"" style=""color:#000000; font-family:calibri;"" >" + _
-                  "<tr bgcolor=""#FFFF00"" valign=""Center"" align=""Center"">" + mytabletitles + _
+                  "<tr bgcolor=""#FFFF00"" valign=""Center"" align=""Center"">" + htmlTableTitles + _
                   "</tr>" + _
                   "<tr valign=""Center"" align=""Center"">" + mytablecore + _
                   "</tr></table>]]>"
@@ -443,7 +442,7 @@ Public Class MainForm
         ' This sub routine loads a CSV files in the datagridview. It does not care about the format of the source file (v2011)
 
         Dim MyReader As StreamReader
-        Dim myarr1, myarr2, myarr3 As String()
+        Dim myarr1 As String()
         Dim countofrows As Integer         ' Length of the excel file to be handled
         Dim myreadline, myreadline2 As String
         Dim mysourcefilename As String
@@ -493,15 +492,12 @@ Public Class MainForm
 
         Dim countofrows As Integer         ' Length of the excel file to be handled
         Dim myreadline As String
-        Dim lonorigin As String = ""
-        Dim latorigin As String = ""
         Dim myarr1, myarr2 As String()
         Dim MyReader As StreamReader
         Dim mysourcefilename As String
         Dim switchvar As String
         Dim mywaypointline As String = ""
 
-        myreadline = ""
         ' The first row holds column titles, matching a source whose first line is titles.
         myreadline = "Source File Name,Latitude,Longitude"
         DataGridView1.ColumnCount = 3
@@ -512,7 +508,6 @@ Public Class MainForm
         MyReader = New StreamReader(MySourceFile)
         countofrows = 0
 
-        mysourcefilename = ""
         mysourcefilename = TxtBox_SourceFolder.Text.Substring(TxtBox_SourceFolder.Text.LastIndexOf(Path.DirectorySeparatorChar) + 1)
         mysourcefilename = mysourcefilename.Substring(0, mysourcefilename.Length - 4)            ' We remove the file extension
         switchvar = ""
